@@ -1,0 +1,56 @@
+Public Class Form1
+
+    Private Sub 저장ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 저장ToolStripMenuItem.Click
+        Dim result As DialogResult = SaveFileDialog1.ShowDialog
+
+        If result = Windows.Forms.DialogResult.OK Then
+
+            Dim file As String = SaveFileDialog1.FileName
+            ' False overwrites an existing file with the box's whole text instead of appending to
+            ' it.
+            My.Computer.FileSystem.WriteAllText(file, TextBox1.Text, False)
+
+        End If
+
+    End Sub
+
+    Private Sub 열기ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 열기ToolStripMenuItem.Click
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog
+
+        ' On Cancel the box keeps its current text.
+        If result = Windows.Forms.DialogResult.OK Then
+            Dim file As String = OpenFileDialog1.FileName
+            Dim strTest As String = My.Computer.FileSystem.ReadAllText(file)
+            TextBox1.Text = strTest
+
+        End If
+
+    End Sub
+
+    Private Sub 글꼴ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 글꼴ToolStripMenuItem.Click
+
+        Dim result As DialogResult = FontDialog1.ShowDialog
+
+        If result = Windows.Forms.DialogResult.OK Then
+
+            TextBox1.Font = FontDialog1.Font
+            ' Replaces any colour set through 색상 with the font dialog's colour, so picking a font
+            ' after a colour undoes that colour.
+            TextBox1.ForeColor = FontDialog1.Color
+
+        End If
+
+    End Sub
+
+    Private Sub 색상ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 색상ToolStripMenuItem.Click
+        Dim result As DialogResult = ColorDialog1.ShowDialog
+
+        If result = Windows.Forms.DialogResult.OK Then
+
+            TextBox1.ForeColor = ColorDialog1.Color
+
+        End If
+
+
+    End Sub
+End Class

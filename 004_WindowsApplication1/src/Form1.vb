@@ -1,0 +1,36 @@
+Public Class Form1
+
+    Private Sub 저장ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 저장ToolStripMenuItem.Click
+        Dim result As DialogResult = SaveFileDialog1.ShowDialog()
+        If (result = Windows.Forms.DialogResult.OK) Then
+            Dim filename As String = SaveFileDialog1.FileName
+            ' False replaces any existing file instead of appending, so the saved file holds
+            ' exactly the box's current text.
+            My.Computer.FileSystem.WriteAllText(filename, TextBox1.Text, False)
+        End If
+    End Sub
+
+    Private Sub 열기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 열기ToolStripMenuItem.Click
+        Dim result As DialogResult = OpenFileDialog1.ShowDialog()
+        ' Cancelling the dialog leaves the box unchanged.
+        If (result = Windows.Forms.DialogResult.OK) Then
+            Dim filename As String = OpenFileDialog1.FileName
+            Dim txt As String = My.Computer.FileSystem.ReadAllText(filename)
+            ' This replaces the box's whole contents, so unsaved edits are discarded without
+            ' asking.
+            TextBox1.Text = txt
+        End If
+    End Sub
+
+    Private Sub 글꼴ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 글꼴ToolStripMenuItem.Click
+        Dim result As DialogResult = FontDialog1.ShowDialog()
+        If (result = Windows.Forms.DialogResult.OK) Then
+            TextBox1.Font = FontDialog1.Font
+            TextBox1.ForeColor = FontDialog1.Color
+        End If
+    End Sub
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class
