@@ -53,4 +53,25 @@ Public Class Form1
 
 
     End Sub
+
+    Private Sub 인쇄ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 인쇄ToolStripMenuItem.Click
+        Dim result As DialogResult = PrintDialog1.ShowDialog
+
+        If result = Windows.Forms.DialogResult.OK Then
+
+            PrintDocument1.Print()
+
+        End If
+
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Using brush As New SolidBrush(TextBox1.ForeColor)
+            e.Graphics.DrawString(TextBox1.Text, TextBox1.Font, brush, e.MarginBounds)
+        End Using
+    End Sub
+
+    Private Sub 끝내기ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 끝내기ToolStripMenuItem.Click
+        Me.Close()
+    End Sub
 End Class

@@ -33,4 +33,28 @@ Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
+
+    Private Sub 색상ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 색상ToolStripMenuItem.Click
+        Dim result As DialogResult = ColorDialog1.ShowDialog()
+        If (result = Windows.Forms.DialogResult.OK) Then
+            TextBox1.ForeColor = ColorDialog1.Color
+        End If
+    End Sub
+
+    Private Sub 인쇄ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 인쇄ToolStripMenuItem.Click
+        Dim result As DialogResult = PrintDialog1.ShowDialog()
+        If (result = Windows.Forms.DialogResult.OK) Then
+            PrintDocument1.Print()
+        End If
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Using brush As New SolidBrush(TextBox1.ForeColor)
+            e.Graphics.DrawString(TextBox1.Text, TextBox1.Font, brush, e.MarginBounds)
+        End Using
+    End Sub
+
+    Private Sub 끝내기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 끝내기ToolStripMenuItem.Click
+        Me.Close()
+    End Sub
 End Class
