@@ -16,8 +16,7 @@ Public Class Form1
     ''' Leaves the connection open; each caller closes it after its command and refresh.
     ''' </summary>
     Private Sub db_connection()
-        dbConn.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;" +
-            "DataSource=C:\VB2019\database\학생정보.accdb"
+        dbConn.ConnectionString = My.Settings.학생정보ConnectionString
         dbConn.Open()
         selectCom.Connection = dbConn
         selectCom.CommandText = "SELECT * FROM stuinfo"
