@@ -29,13 +29,13 @@ Public Class Form1
 
     Private Sub 글꼴ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 글꼴ToolStripMenuItem.Click
 
+        ' The dialog shows no colour choice, so it keeps the box's colour, such as one set through 색상.
+        FontDialog1.Color = TextBox1.ForeColor
         Dim result As DialogResult = FontDialog1.ShowDialog
 
         If result = Windows.Forms.DialogResult.OK Then
 
             TextBox1.Font = FontDialog1.Font
-            ' Replaces any colour set through 색상 with the font dialog's colour, so picking a font
-            ' after a colour undoes that colour.
             TextBox1.ForeColor = FontDialog1.Color
 
         End If

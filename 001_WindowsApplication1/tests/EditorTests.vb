@@ -50,9 +50,9 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub FontSetsTheBoxFontAndColour()
+    Public Sub FontSetsTheBoxFontAndKeepsItsColour()
         form.FontDialog1.Font = New Font(FontFamily.GenericSerif, 20)
-        form.FontDialog1.Color = Color.Blue
+        form.TextBox1.ForeColor = Color.Blue
         Using AnswerDialogs(True)
             form.글꼴ToolStripMenuItem.PerformClick()
         End Using

@@ -81,6 +81,16 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
+    Public Sub AddOfAStudentNumberThatIsThereShowsTheErrorAndTheButtonsGoOnWorking()
+        Using AnswerDialogs(True)
+            form.Button2.PerformClick()
+            Type("1002", "이지은", "인천", "010-2222")
+            form.Button3.PerformClick()
+        End Using
+        Assert.Equal({"1001|김민수|서울|010-1000", "1002|이지은|인천|010-2222"}, Query("SELECT * FROM stuinfo ORDER BY 학번"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheStudentOfBoxOne()
         form.Button4.PerformClick()
         Assert.Equal({"1002|이지은|부산|010-2000"}, Query("SELECT * FROM stuinfo"))

@@ -39,6 +39,8 @@ Public Class Form1
                 Return False
             End If
         Catch ex As Exception
+            MsgBox("서버와의 연결에 실패하였습니다", , "에러")
+            Return False
         End Try
 
         IsConn = True
@@ -69,6 +71,8 @@ Public Class Form1
                 Output("(System) 서버 (" & servAddr & ") 에 접속되었습니다.")
             Case Header.Disconn
                 Output("(System) 서버와의 연결이 종료되었습니다.")
+                IsConn = False
+                client.Close()
                 ControlSelector("disconn")
             Case Header.Data
                 Output(data)

@@ -23,6 +23,8 @@ Public Class Form1
     End Sub
 
     Private Sub 글꼴ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 글꼴ToolStripMenuItem.Click
+        ' The dialog shows no colour choice, so it keeps the box's colour, such as one set through 색상.
+        FontDialog1.Color = TextBox1.ForeColor
         Dim result As DialogResult = FontDialog1.ShowDialog()
         If (result = Windows.Forms.DialogResult.OK) Then
             TextBox1.Font = FontDialog1.Font

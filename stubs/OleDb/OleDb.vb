@@ -10,6 +10,7 @@ Namespace Global.System.Data.OleDb
         Friend Sqlite As SqliteConnection
 
         Public Sub Open()
+            If Sqlite IsNot Nothing AndAlso Sqlite.State = ConnectionState.Open Then Throw New InvalidOperationException("The connection is already open.")
             Sqlite = New SqliteConnection("Data Source=" & DatabaseFile() & ";FailIfMissing=True")
             Sqlite.Open()
         End Sub
