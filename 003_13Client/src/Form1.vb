@@ -152,7 +152,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub TextBox2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown
+    Private Sub TextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown
         ' Enter goes through Button3, so the same empty check and send path apply.
         If e.KeyCode = Keys.Enter Then Button3.PerformClick()
     End Sub
